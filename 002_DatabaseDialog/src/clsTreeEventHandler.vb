@@ -1,0 +1,3 @@
+Friend Class clsTreeEventHandler
+
+End Class
