@@ -1,0 +1,34 @@
+// Stand-in for Windows' regsvr32.exe, which this machine lacks (there is no COM here).
+// It registers nothing: it records each request it gets ("register <file>" or
+// "unregister <file>") as one line of regsvr32.log beside itself.
+using System;
+using System.IO;
+using System.Linq;
+using System.Text.RegularExpressions;
+
+namespace Regsvr32Stub
+{
+    static class Program
+    {
+        static int Main(string[] args)
+        {
+            // regsvr32's switches are /u /s /i[:cmdline] /n /c; anything else (a Unix path starts
+            // with "/" too) is a file.
+            Func<string, bool> isSwitch = a => Regex.IsMatch(a, "^/[usinc](:.*)?$", RegexOptions.IgnoreCase);
+            var switches = args.Where(isSwitch).Select(a => a.ToLowerInvariant()).ToList();
+            var files = args.Where(a => !isSwitch(a)).ToList();
+            if (files.Count == 0)
+                return 1;
+
+            string mode = switches.Contains("/u") ? "unregister" : "register";
+            string log = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "regsvr32.log");
+            using (var stream = new FileStream(log, FileMode.Append, FileAccess.Write, FileShare.ReadWrite))
+            using (var writer = new StreamWriter(stream))
+            {
+                foreach (var file in files)
+                    writer.WriteLine(mode + " " + file.Trim('"'));
+            }
+            return 0;
+        }
+    }
+}
