@@ -298,7 +298,7 @@ Partial Public Class MainForm
     ''' Nothing until assigned. Any call through this interface before then raises a
     ''' NullReferenceException.
     ''' </summary>
-    Private m_IOEM As Galtarix.OEM.IOemNeutralApplication
+    Private m_IOEM As Galtarix.OEM.IOEM_NeutralApp
     ''' <summary>
     ''' Starts as False, so no OEM error is reported until one is recorded here.
     ''' </summary>

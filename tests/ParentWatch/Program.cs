@@ -1,0 +1,28 @@
+using System;
+using System.Threading;
+
+using Galtarix.Server.ExtractionProcess;
+using Galtarix.Server.Scheduler.Interface;
+
+namespace ParentWatch
+{
+    /// <summary>
+    /// ParentWatch.exe &lt;pipe address&gt; &lt;parent process id&gt;: starts the extraction process's Main,
+    /// initializes it with the given parent and waits; only the parent's exit ends this process.
+    /// </summary>
+    static class Program
+    {
+        static int Main(string[] args)
+        {
+            var main = new Thread(() => Galtarix.Server.ExtractionProcess.Program.Main(new[] { args[0] }));
+            main.Start();
+
+            var service = new ExtractionProcessImpl();
+            service.InitializeProcess(new ExtractionProcessInfo { ProcessID = int.Parse(args[1]), NumberOfRecognitionProcesses = 1 });
+            Console.WriteLine("watching");
+
+            main.Join();
+            return 0;
+        }
+    }
+}
