@@ -357,7 +357,7 @@ namespace ServiceConfiguration
                     @"SYSTEM\CurrentControlSet\Services\" + Service.SchedulerServiceName, "ObjectName", string.Empty);
 
             lblAccountKBLearningServiceName.Text = RegistryAccessor.Instance.GetValue<string>(eRegistryRoot.HklmWin64,
-                  @"SYSTEM\CurrentControlSet\Services\" + Service.KblServiceName, "ObjectName", string.Empty);
+                  @"SYSTEM\CurrentControlSet\Services\" + Service.KnowledgeBaseModuleServiceName, "ObjectName", string.Empty);
         }
 
         /// <summary>
