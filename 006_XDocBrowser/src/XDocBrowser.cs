@@ -371,8 +371,8 @@ namespace XDocBrowser
         { 
             String sTitle;
             String sFolder = Assembly.GetExecutingAssembly().Location;
-            // Folder of the executable, cut at the last backslash.
-            String sIniFolder = sFolder.Substring(0, sFolder.LastIndexOf('\\'));
+            // Folder of the executable, cut at the last path separator.
+            String sIniFolder = sFolder.Substring(0, sFolder.LastIndexOf(Path.DirectorySeparatorChar));
             OEMInfo oeminfo = new OEMInfo();	 
             try
 		    {	 
