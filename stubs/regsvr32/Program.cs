@@ -4,7 +4,9 @@
 using System;
 using System.IO;
 using System.Linq;
+using System.Text;
 using System.Text.RegularExpressions;
+using System.Threading;
 
 namespace Regsvr32Stub
 {
@@ -22,11 +24,20 @@ namespace Regsvr32Stub
 
             string mode = switches.Contains("/u") ? "unregister" : "register";
             string log = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "regsvr32.log");
-            using (var stream = new FileStream(log, FileMode.Append, FileAccess.Write, FileShare.ReadWrite))
-            using (var writer = new StreamWriter(stream))
+            // ComReg starts one instance per file at once: each waits for the file's lock, then appends.
+            using (var stream = new FileStream(log, FileMode.OpenOrCreate, FileAccess.Write, FileShare.ReadWrite))
             {
-                foreach (var file in files)
-                    writer.WriteLine(mode + " " + file.Trim('"'));
+                while (true)
+                {
+                    try { stream.Lock(0, long.MaxValue); break; }
+                    catch (IOException) { Thread.Sleep(10); }
+                }
+                var text = string.Concat(files.Select(file => mode + " " + file.Trim('"') + Environment.NewLine));
+                var bytes = Encoding.UTF8.GetBytes(text);
+                stream.Seek(0, SeekOrigin.End);
+                stream.Write(bytes, 0, bytes.Length);
+                stream.Flush();
+                stream.Unlock(0, long.MaxValue);
             }
             return 0;
         }

@@ -1,6 +1,7 @@
 using System;
 using System.Diagnostics;
 using System.IO;
+using System.Linq;
 using Xunit;
 
 namespace ComReg.Tests
@@ -78,12 +79,13 @@ namespace ComReg.Tests
         [Fact]
         public void RegistersEveryDllOfTheFolder()
         {
-            var folder = MakeDllFolder("a.dll", "b.dll", "notes.txt");
+            // One regsvr32 starts per DLL at once: every request must reach the log.
+            var dlls = Enumerable.Range(10, 12).Select(i => "Gx" + i + ".dll").ToArray();
+            var folder = MakeDllFolder(dlls.Concat(new[] { "notes.txt" }).ToArray());
 
             RunComReg("/path", folder);
 
-            Assert.Equal(new[] { "register " + Path.Combine(folder, "a.dll"), "register " + Path.Combine(folder, "b.dll") },
-                WaitForRequests(2));
+            Assert.Equal(dlls.Select(dll => "register " + Path.Combine(folder, dll)), WaitForRequests(12));
         }
 
         [Fact]

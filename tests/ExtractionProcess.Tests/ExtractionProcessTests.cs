@@ -281,6 +281,24 @@ namespace ExtractionProcess.Tests
             }
         }
 
+        [Fact]
+        public void Logger_KeepsEveryLineOfWritersInSeparateProcesses()
+        {
+            var log = LogLength();
+            var helper = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ParentWatch.exe");
+            var writers = Enumerable.Range(0, 3)
+                .Select(_ => Process.Start(new ProcessStartInfo("mono", "\"" + helper + "\" log 500") { UseShellExecute = false }))
+                .ToList();
+            writers.ForEach(writer => Assert.True(writer.WaitForExit(60000)));
+
+            var lines = LogSince(log).Split(new[] { Environment.NewLine }, StringSplitOptions.RemoveEmptyEntries).Select(line => line.Split('\t')).ToList();
+            foreach (var writer in writers)
+            {
+                Assert.Equal(Enumerable.Range(0, 500).Select(i => "line " + i),
+                    lines.Where(fields => fields.Length == 4 && fields[2] == writer.Id.ToString()).Select(fields => fields[3]));
+            }
+        }
+
         private static Thread StartMain(params string[] args)
         {
             var main = new Thread(() => Program.Main(args)) { IsBackground = true };

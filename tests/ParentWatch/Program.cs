@@ -14,6 +14,13 @@ namespace ParentWatch
     {
         static int Main(string[] args)
         {
+            if (args[0] == "log")
+            {
+                // ParentWatch.exe log <count>: writes count lines through the logger, as an extraction process does.
+                for (int i = 0; i < int.Parse(args[1]); i++)
+                    SchedulerLogger.GetInstance().LogExtractionProcess(LogLevel.Information, System.Diagnostics.Process.GetCurrentProcess().Id, "line " + i);
+                return 0;
+            }
             var main = new Thread(() => Galtarix.Server.ExtractionProcess.Program.Main(new[] { args[0] }));
             main.Start();
 

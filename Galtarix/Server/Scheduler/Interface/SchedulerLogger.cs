@@ -1,6 +1,8 @@
 using System;
 using System.Globalization;
 using System.IO;
+using System.Text;
+using System.Threading;
 
 namespace Galtarix.Server.Scheduler.Interface
 {
@@ -33,9 +35,22 @@ namespace Galtarix.Server.Scheduler.Interface
             var line = string.Format(CultureInfo.InvariantCulture, "{0:yyyy-MM-dd HH:mm:ss.fff}\t{1}\t{2}\t{3}{4}",
                 DateTime.Now, level, processId, message, Environment.NewLine);
 
+            // Extraction processes of one installation share the file: wait for its lock, then append.
             lock (_lock)
             {
-                File.AppendAllText(ExtractionProcessLogFile, line);
+                using (var stream = new FileStream(ExtractionProcessLogFile, FileMode.OpenOrCreate, FileAccess.Write, FileShare.ReadWrite))
+                {
+                    while (true)
+                    {
+                        try { stream.Lock(0, long.MaxValue); break; }
+                        catch (IOException) { Thread.Sleep(1); }
+                    }
+                    var bytes = Encoding.UTF8.GetBytes(line);
+                    stream.Seek(0, SeekOrigin.End);
+                    stream.Write(bytes, 0, bytes.Length);
+                    stream.Flush();
+                    stream.Unlock(0, long.MaxValue);
+                }
             }
         }
     }
