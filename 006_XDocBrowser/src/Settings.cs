@@ -36,7 +36,6 @@ namespace XDocBrowser
         public Boolean ReadOnly
         {
             get { return m_bReadOnly; }
-            set { m_bReadOnly = value; }
         }
 
         /// <summary>

@@ -9,8 +9,8 @@ namespace Galtarix.Shared
         private const string CultureValueName = "Culture";
 
         /// <summary>
-        /// Sets the UI culture of the current thread, and of threads started later, to the culture
-        /// named by HKLM\<paramref name="registryPath"/>\Culture. Without a value the culture stays
+        /// Sets the UI culture of the current thread to the culture named by
+        /// HKLM\<paramref name="registryPath"/>\Culture. Without a value the culture stays
         /// as it is; an unknown name throws CultureNotFoundException.
         /// </summary>
         public static void InitializeCulture(string registryPath)
@@ -21,7 +21,6 @@ namespace Galtarix.Shared
 
             CultureInfo culture = CultureInfo.GetCultureInfo(cultureName);
             Thread.CurrentThread.CurrentUICulture = culture;
-            CultureInfo.DefaultThreadCurrentUICulture = culture;
         }
     }
 }

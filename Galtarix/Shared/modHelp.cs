@@ -1,5 +1,6 @@
 using System;
 using System.Diagnostics;
+using System.IO;
 using System.Windows.Forms;
 using Galtarix.Transformation.Shared.Registry;
 
@@ -24,6 +25,10 @@ namespace Galtarix.Shared
             }
 
             string page = rootPath.TrimEnd('/', '\\') + "/" + moduleName + "/index.htm";
+            // A folder root is handed on as a file address, which keeps the anchor; web roots stay as they are.
+            Uri root;
+            if (!Uri.TryCreate(rootPath, UriKind.Absolute, out root) || root.IsFile)
+                page = new Uri(Path.GetFullPath(page)).AbsoluteUri;
             if (helpId != 0)
                 page += "#" + helpId;
 

@@ -8,7 +8,7 @@ using Microsoft.Win32;
 
 namespace System.ServiceProcess
 {
-    public class ServiceController : IDisposable
+    public class ServiceController
     {
         private const string ServicesKey = @"SYSTEM\CurrentControlSet\Services\";
         private const string StatusValue = "Status";
@@ -18,11 +18,6 @@ namespace System.ServiceProcess
 
         public ServiceController()
         {
-        }
-
-        public ServiceController(string name)
-        {
-            ServiceName = name;
         }
 
         public string ServiceName { get; set; }
@@ -90,10 +85,6 @@ namespace System.ServiceProcess
                 Thread.Sleep(250);
                 Refresh();
             }
-        }
-
-        public void Dispose()
-        {
         }
 
         private static ServiceControllerStatus ReadStatus(RegistryKey key)

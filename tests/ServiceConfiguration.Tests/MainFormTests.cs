@@ -44,7 +44,6 @@ namespace ServiceConfiguration.Tests
             {
                 closer.Dispose();
                 Thread.CurrentThread.CurrentUICulture = uiCulture;
-                CultureInfo.DefaultThreadCurrentUICulture = null;
             }
 
             Assert.Equal("Acme - Server Service Configuration", title);
@@ -166,7 +165,7 @@ namespace ServiceConfiguration.Tests
         }
 
         [Fact]
-        public void Help_F1OpensPageUnderRegisteredRoot_ButtonWithoutRootShowsMessage()
+        public void Help_F1OpensPageUnderWebOrFolderRoot_ButtonWithoutRootShowsMessage()
         {
             string folder = NewFolder();
             string opened = Path.Combine(folder, "opened");
@@ -182,6 +181,12 @@ namespace ServiceConfiguration.Tests
             Assert.Empty(f1);
             WaitFor(() => File.Exists(opened));
             Assert.Equal("http://help.example/Server/index.htm#4", File.ReadAllText(opened).Trim());
+
+            File.Delete(opened);
+            SetValue(Galtarix.Mailroom.Common.modMain.GetWebHelpRegistryPath(Oemization.Instance.RegistrySection), "HelpRootPath", folder + "/help files");
+            Answering(DialogResult.OK, () => typeof(Form).GetMethod("OnKeyDown", BindingFlags.NonPublic | BindingFlags.Instance).Invoke(form, new object[] { new KeyEventArgs(Keys.F1) }));
+            WaitFor(() => File.Exists(opened));
+            Assert.Equal("file://" + folder + "/help%20files/Server/index.htm#4", File.ReadAllText(opened).Trim());
         }
 
         [Fact]
