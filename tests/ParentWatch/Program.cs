@@ -17,8 +17,9 @@ namespace ParentWatch
             if (args[0] == "log")
             {
                 // ParentWatch.exe log <count>: writes count lines through the logger, as an extraction process does.
-                for (int i = 0; i < int.Parse(args[1]); i++)
-                    SchedulerLogger.GetInstance().LogExtractionProcess(LogLevel.Information, System.Diagnostics.Process.GetCurrentProcess().Id, "line " + i);
+                int count = int.Parse(args[1]), processId = System.Diagnostics.Process.GetCurrentProcess().Id;
+                for (int i = 0; i < count; i++)
+                    SchedulerLogger.GetInstance().LogExtractionProcess(LogLevel.Information, processId, "line " + i);
                 return 0;
             }
             var main = new Thread(() => Galtarix.Server.ExtractionProcess.Program.Main(new[] { args[0] }));

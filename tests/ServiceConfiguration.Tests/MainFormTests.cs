@@ -172,10 +172,12 @@ namespace ServiceConfiguration.Tests
             WriteScript(Path.Combine(folder, "xdg-open"), "echo \"$1\" > \"" + opened + "\"");
             Environment.SetEnvironmentVariable("PATH", folder + ":" + Environment.GetEnvironmentVariable("PATH"));
             MainForm form = OpenMainForm();
+            string helpKey = Galtarix.Mailroom.Common.modMain.GetWebHelpRegistryPath(Oemization.Instance.RegistrySection);
+            Action pressF1 = () => typeof(Form).GetMethod("OnKeyDown", BindingFlags.NonPublic | BindingFlags.Instance).Invoke(form, new object[] { new KeyEventArgs(Keys.F1) });
 
             List<string> noRoot = Answering(DialogResult.OK, () => form.btnHelp.PerformClick());
-            SetValue(Galtarix.Mailroom.Common.modMain.GetWebHelpRegistryPath(Oemization.Instance.RegistrySection), "HelpRootPath", "http://help.example/");
-            List<string> f1 = Answering(DialogResult.OK, () => typeof(Form).GetMethod("OnKeyDown", BindingFlags.NonPublic | BindingFlags.Instance).Invoke(form, new object[] { new KeyEventArgs(Keys.F1) }));
+            SetValue(helpKey, "HelpRootPath", "http://help.example/");
+            List<string> f1 = Answering(DialogResult.OK, pressF1);
 
             Assert.Contains("HelpRootPath", Assert.Single(noRoot));
             Assert.Empty(f1);
@@ -183,8 +185,8 @@ namespace ServiceConfiguration.Tests
             Assert.Equal("http://help.example/Server/index.htm#4", File.ReadAllText(opened).Trim());
 
             File.Delete(opened);
-            SetValue(Galtarix.Mailroom.Common.modMain.GetWebHelpRegistryPath(Oemization.Instance.RegistrySection), "HelpRootPath", folder + "/help files");
-            Answering(DialogResult.OK, () => typeof(Form).GetMethod("OnKeyDown", BindingFlags.NonPublic | BindingFlags.Instance).Invoke(form, new object[] { new KeyEventArgs(Keys.F1) }));
+            SetValue(helpKey, "HelpRootPath", folder + "/help files");
+            Answering(DialogResult.OK, pressF1);
             WaitFor(() => File.Exists(opened));
             Assert.Equal("file://" + folder + "/help%20files/Server/index.htm#4", File.ReadAllText(opened).Trim());
         }
