@@ -2,6 +2,7 @@ using System;
 using System.Collections.Generic;
 using System.Diagnostics;
 using System.IO;
+using System.IO.Pipes;
 using System.Linq;
 using System.ServiceModel;
 using System.Threading;
@@ -48,13 +49,15 @@ namespace ExtractionProcess.Tests
             {
                 using (var ready = new EventWaitHandle(false, EventResetMode.ManualReset, eventName))
                 {
-                    var main = StartMain(PipeAddress(), eventName);
+                    var address = PipeAddress();
+                    var main = StartMain(address, eventName);
                     Assert.True(ready.WaitOne(TimeSpan.FromSeconds(30)), "launcher event not set");
                     Assert.True(main.IsAlive);
 
                     NewService(false).QuitProcess();
 
                     Assert.True(main.Join(TimeSpan.FromSeconds(30)), "Main did not end");
+                    ReleasePipe(address);
                 }
             }
             finally
@@ -72,7 +75,8 @@ namespace ExtractionProcess.Tests
             Assert.Contains("\tError\t" + Process.GetCurrentProcess().Id + "\tError in Main:", LogSince(log));
 
             log = LogLength();
-            var main = StartMain(PipeAddress(), "no_such_event_" + Guid.NewGuid().ToString("N"));
+            var address = PipeAddress();
+            var main = StartMain(address, "no_such_event_" + Guid.NewGuid().ToString("N"));
             Assert.True(SpinWait.SpinUntil(() => LogSince(log).Contains("\tWarning\t"), TimeSpan.FromSeconds(30)));
             Assert.Contains("but mutex is not created", LogSince(log));
             Thread.Sleep(200);
@@ -80,6 +84,7 @@ namespace ExtractionProcess.Tests
 
             NewService(false).QuitProcess();
             Assert.True(main.Join(TimeSpan.FromSeconds(30)));
+            ReleasePipe(address);
         }
 
         [Fact]
@@ -309,6 +314,18 @@ namespace ExtractionProcess.Tests
         private static string PipeAddress()
         {
             return "net.pipe://localhost/ExtractionProcessTests/" + Guid.NewGuid().ToString("N");
+        }
+
+        /// <summary>
+        /// Mono's pipe host, once closed, still waits on the pipe for a client; one connection ends that
+        /// wait, so that no thread is blocked there when xunit unloads the test domain (Mono aborts then).
+        /// </summary>
+        private static void ReleasePipe(string address)
+        {
+            using (var client = new NamedPipeClientStream(".", new Uri(address).AbsolutePath.Trim('/').Replace('/', '\\')))
+            {
+                client.Connect(5000);
+            }
         }
 
         private static ExtractionProcessInfo Settings(int parentId)
