@@ -4,7 +4,6 @@
 // toolbar is shown in the form's dock area of its manager as a plain Windows Forms MenuStrip or ToolStrip.
 using System;
 using System.ComponentModel;
-using System.Drawing;
 using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinToolbars
@@ -227,7 +226,7 @@ namespace Infragistics.Win.UltraWinToolbars
             var item = new ToolStripMenuItem(root.SharedPropsInternal.Caption) { Name = root.Key };
             Appearance appearance = root.SharedPropsInternal.AppearancesSmall.Appearance;
             if (appearance != null)
-                item.Image = appearance.Image as Image;
+                item.Image = appearance.ImageValue;
             if (root.SharedPropsInternal.Shortcut != Shortcut.None)
                 item.ShortcutKeys = (Keys)root.SharedPropsInternal.Shortcut;
             var popup = root as PopupMenuTool;

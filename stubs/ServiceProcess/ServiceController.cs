@@ -16,10 +16,6 @@ namespace System.ServiceProcess
 
         private ServiceControllerStatus? _status;
 
-        public ServiceController()
-        {
-        }
-
         public string ServiceName { get; set; }
 
         /// <summary>
