@@ -15,9 +15,9 @@ namespace ComReg
 
             Console.WriteLine(commandLine);
 
-            // Accepted counts are /path value (2), /path plus /pre (4), and those with /u (5); any
+            // Accepted counts are /path value (2), with /u (3), with /pre (4), and with both (5); any
             // other count shows help and exits.
-            if (args.Length != 2 && args.Length != 4 && args.Length != 5)
+            if (args.Length < 2 || args.Length > 5)
             {
                 OutputHelp();
                 return;
@@ -96,7 +96,7 @@ namespace ComReg
             //iterate throug all dll file in the given directory with the given prefix
             foreach (var file in directory.GetFiles(prefix + "*.dll"))
             {
-                var process = new Process();
+                using var process = new Process();
 
                 // The path is wrapped in quotes so regsvr32 reads a folder or file name with
                 // spaces as one argument; /s suppresses its message boxes.

@@ -169,6 +169,8 @@ namespace Galtarix.Server.ExtractionProcess
                             schedulerTask.Extraction,
                             schedulerTask.Validate,
                             onlineLearningPath));
+                        // Counts left by an earlier task that failed after reporting pages are dropped.
+                        _processedInfo = null;
                         _server.ProcessFolderDocument(schedulerTask, emptyActivationCodes);
                         // _processedInfo is filled by the ProcessedPages event while
                         // ProcessFolderDocument runs; it stays null if no pages were reported.
@@ -383,8 +385,11 @@ namespace Galtarix.Server.ExtractionProcess
             var currentId = Process.GetCurrentProcess().Id;
 
             _server.ProcessedPages -= OnProcessedPages;
-            // This throws if InitializeProcess never set _parentProcess.
-            _parentProcess.Exited -= SchedulerImplExited;
+            // _parentProcess stays null if InitializeProcess never ran or failed before looking it up.
+            if (_parentProcess != null)
+            {
+                _parentProcess.Exited -= SchedulerImplExited;
+            }
 
             if (bForceTermination)
             {

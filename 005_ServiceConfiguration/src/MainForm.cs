@@ -77,8 +77,9 @@ namespace ServiceConfiguration
             {
                 InitializeLogonAcControls();
             }
-            catch (Exception)
+            catch (Exception ex)
             {
+                MessageBox.Show(ex.Message, Oemization.Instance.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error);
             }
 
             _initializing = false;

@@ -16,10 +16,12 @@ namespace ServiceConfiguration
             try
             {
                 // We assume that a normal user will have Read access to "HKLM\SOFTWARE\Galtarix\Transformation\4.0\Server" but not Full
-                RegistryPermission p = new System.Security.Permissions.RegistryPermission(RegistryPermissionAccess.AllAccess, @"SOFTWARE\Galtarix\Transformation\4.0\Server");
-                // Demanding full access on the server key is the administrator check; a user who
-                // can only read it gets the warning and the tool exits.
-                p.Demand();
+                // Opening the server key for writing is the administrator check; a user who can
+                // only read it gets the warning and the tool exits.
+                using (Microsoft.Win32.RegistryKey hklm = Microsoft.Win32.RegistryKey.OpenBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, Microsoft.Win32.RegistryView.Registry64))
+                {
+                    hklm.OpenSubKey(@"SOFTWARE\Galtarix\Transformation\4.0\Server", true)?.Close();
+                }
             }
             catch (System.Security.SecurityException)
             {

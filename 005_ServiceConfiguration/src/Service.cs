@@ -45,7 +45,7 @@ namespace ServiceConfiguration
 		/// <returns>true for success, false otherwise</returns>
 		private static bool StartService( string serviceName, string displayName )
 		{
-			ServiceController controller = new ServiceController();
+			using ServiceController controller = new ServiceController();
 			try
 			{
 				controller.ServiceName = serviceName;
@@ -61,7 +61,7 @@ namespace ServiceConfiguration
 				return true;
 			}
 
-			// Only a failure of the first Start call makes this method return false.
+			// A failure of the first Start call, or of the retry below, makes this method return false.
 			try
 			{
 				controller.Start();
@@ -73,8 +73,8 @@ namespace ServiceConfiguration
 			}
 			try
 			{
-				// On timeout or failure one more Start is tried and its error is swallowed, so
-				// this method returns true even if the service never came up.
+				// On timeout or failure one more Start is tried; if that fails too, its error is
+				// shown and this method returns false.
 				controller.WaitForStatus( ServiceControllerStatus.Running, System.TimeSpan.FromSeconds( 30.0 ) ); // 30 Seconds; default = infinite
 				controller.Refresh();
 			}
@@ -85,8 +85,11 @@ namespace ServiceConfiguration
 				{
 					controller.Start();
 				}
-				catch ( System.Exception )
-				{ }
+				catch ( System.Exception ex )
+				{
+					MessageBox.Show( System.String.Format(Properties.Resources.Error_ServiceCannotBeStarted, displayName, ex.Message ) );
+					return false;
+				}
 			}
 			return true;
 		}
@@ -97,7 +100,7 @@ namespace ServiceConfiguration
 		/// <returns>true for success, false otherwise</returns>
 		private static bool StopService( string serviceName, string displayName )
 		{
-			ServiceController controller = new ServiceController();
+			using ServiceController controller = new ServiceController();
 			try
 			{
 				controller.ServiceName = serviceName;

@@ -583,29 +583,36 @@ namespace XDocBrowser
         private void OpenXDocument(String sFileName, Boolean bLoadFolder, int PageIndex)
         {
             // Set before anything else so that selection changes and recent-file clicks raised
-            // during the load are ignored; it is cleared only as the last step.
+            // during the load are ignored; it is cleared only as the last step, also when the
+            // load fails.
             m_bIsLoadingDocument = true;
             Cursor = Cursors.WaitCursor;
-            m_oXDoc.Load(sFileName);
-            xdbMain.StartWithDocument(m_oXDoc);
-            if (PageIndex >= 0)
+            try
             {
-                xdbMain.GotoPage(PageIndex);
+                m_oXDoc.Load(sFileName);
+                xdbMain.StartWithDocument(m_oXDoc);
+                if (PageIndex >= 0)
+                {
+                    xdbMain.GotoPage(PageIndex);
+                }
+                tsddDocuments.Text = new FileInfo(sFileName).Name;
+                Text = m_oXDoc.FileName;
+                // Callers moving within the folder that is already listed pass false. This keeps
+                // m_sDocuments and the m_iCurrentDocument they have already set.
+                if (bLoadFolder)
+                {
+                    LoadAllDocumentsInFolder();
+                }
+                updateToolStripControls();
+                // Reset after loading so that the exit prompt only concerns edits to the file now
+                // shown.
+                m_bXDocHasChanged = false;
             }
-            tsddDocuments.Text = new FileInfo(sFileName).Name;
-            Text = m_oXDoc.FileName;
-            // Callers moving within the folder that is already listed pass false. This keeps
-            // m_sDocuments and the m_iCurrentDocument they have already set.
-            if (bLoadFolder)
+            finally
             {
-                LoadAllDocumentsInFolder();
+                Cursor = Cursors.Arrow;
+                m_bIsLoadingDocument = false;
             }
-            updateToolStripControls();
-            // Reset after loading so that the exit prompt only concerns edits to the file now
-            // shown.
-            m_bXDocHasChanged = false;
-            Cursor = Cursors.Arrow;
-            m_bIsLoadingDocument = false;
         }
 
         /// <summary>
@@ -963,7 +970,7 @@ namespace XDocBrowser
 
         private void saveStripMenuItem_Click(Object sender, EventArgs e)
         {
-            m_oXDoc.Save();
+            saveChangesOnXDoc();
         }
 
         private void openToolStripMenuItem_Click(Object sender, EventArgs e)

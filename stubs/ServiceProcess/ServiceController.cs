@@ -8,7 +8,7 @@ using Microsoft.Win32;
 
 namespace System.ServiceProcess
 {
-    public class ServiceController
+    public class ServiceController : System.ComponentModel.Component
     {
         private const string ServicesKey = @"SYSTEM\CurrentControlSet\Services\";
         private const string StatusValue = "Status";

@@ -97,6 +97,12 @@ namespace ComReg.Tests
 
             Assert.Equal(new[] { "unregister " + Path.Combine(folder, "GxOne.dll"), "unregister " + Path.Combine(folder, "GxTwo.dll") },
                 WaitForRequests(2));
+
+            // /path and /u alone, three arguments: every DLL of the folder is unregistered.
+            RunComReg("/path", folder, "/u");
+
+            Assert.Equal(new[] { "GxOne.dll", "GxOne.dll", "GxTwo.dll", "GxTwo.dll", "Other.dll" }.Select(dll => "unregister " + Path.Combine(folder, dll)),
+                WaitForRequests(5));
         }
 
         [Fact]

@@ -174,6 +174,14 @@ namespace ExtractionProcess.Tests
             // Page counts do not carry over to a document without pages.
             task = service.ProcessTask(NewTask(eTask.ProcessDocument, MakeFolder(1, 0)), false);
             Assert.Null(task.ProcessedInfo);
+
+            // Nor from a document whose processing failed after its pages were reported.
+            ProcessedPagesEventHandler fail = pages => throw new IOException("page store failed");
+            Engine(service).ProcessedPages += fail;
+            Assert.Equal(eReturnCode.Failed, service.ProcessTask(NewTask(eTask.ProcessDocument, folder), false).ErrorCode);
+            Engine(service).ProcessedPages -= fail;
+            task = service.ProcessTask(NewTask(eTask.ProcessDocument, MakeFolder(1, 2)), false);
+            Assert.Equal(2, task.ProcessedInfo.ProcessedPageCount);
         }
 
         [Fact]
@@ -240,9 +248,7 @@ namespace ExtractionProcess.Tests
         public void SetNumberOfOCRProcesses_AndDeinitializeProject_ReachTheEngine()
         {
             var service = NewService(true);
-            var engine = (ExtractionServer)typeof(ExtractionProcessImpl)
-                .GetField("_server", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance)
-                .GetValue(service);
+            var engine = Engine(service);
 
             service.SetNumberOfOCRProcesses(4);
             Assert.Equal(4, engine.MaximumRecognitionProcesses);
@@ -255,9 +261,18 @@ namespace ExtractionProcess.Tests
         }
 
         [Fact]
-        public void QuitProcess_BeforeInitializeProcess_Throws()
+        public void QuitProcess_AfterFailedInitializeProcess_DeinitializesAndSignalsQuit()
         {
-            Assert.Throws<NullReferenceException>(() => new ExtractionProcessImpl().QuitProcess());
+            ExtractionServer.LicenseForTest(true);
+            var service = new ExtractionProcessImpl();
+            var settings = Settings(Process.GetCurrentProcess().Id);
+            settings.NumberOfRecognitionProcesses = 0;
+            Assert.Throws<FaultException>(() => service.InitializeProcess(settings));
+
+            service.QuitProcess();
+
+            Assert.False(Engine(service).Licensed);
+            Assert.True(Program.ServiceQuitSignal.WaitOne(0), "quit signal not set");
         }
 
         [Fact]
@@ -302,6 +317,13 @@ namespace ExtractionProcess.Tests
                 Assert.Equal(Enumerable.Range(0, 500).Select(i => "line " + i),
                     lines.Where(fields => fields.Length == 4 && fields[2] == writer.Id.ToString()).Select(fields => fields[3]));
             }
+        }
+
+        private static ExtractionServer Engine(ExtractionProcessImpl service)
+        {
+            return (ExtractionServer)typeof(ExtractionProcessImpl)
+                .GetField("_server", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance)
+                .GetValue(service);
         }
 
         private static Thread StartMain(params string[] args)

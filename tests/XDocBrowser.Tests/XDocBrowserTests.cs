@@ -255,6 +255,14 @@ namespace XDocBrowser.Tests
                 Assert.Contains(messages, m => m.Contains(docs[1]));
                 Assert.DoesNotContain(b.Get<ToolStripMenuItem>("tsMRU").DropDownItems.Cast<ToolStripItem>(), i => i.Name == docs[1]);
                 Assert.Equal(docs[0], b.Form.Text);
+
+                // A listed document that fails to load leaves the recent menu working.
+                string[] gone = Sandbox.Documents(1, 1);
+                b.OpenRecent(gone[0]);
+                File.Delete(gone[1]);
+                Assert.Throws<FileNotFoundException>(() => b.DocList.SelectedIndex = b.DocList.Items.IndexOf("doc1.xdc"));
+                Assert.Empty(b.OpenRecent(docs[0]));
+                Assert.Equal(docs[0], b.Form.Text);
             }
         }
 
