@@ -1,5 +1,5 @@
 using System;
-using System.Security.Permissions;
+using Microsoft.Win32;
 using System.Windows.Forms;
 using Galtarix.Shared;
 
@@ -18,7 +18,7 @@ namespace ServiceConfiguration
                 // We assume that a normal user will have Read access to "HKLM\SOFTWARE\Galtarix\Transformation\4.0\Server" but not Full
                 // Opening the server key for writing is the administrator check; a user who can
                 // only read it gets the warning and the tool exits.
-                using (Microsoft.Win32.RegistryKey hklm = Microsoft.Win32.RegistryKey.OpenBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, Microsoft.Win32.RegistryView.Registry64))
+                using (RegistryKey hklm = RegistryKey.OpenBaseKey(RegistryHive.LocalMachine, RegistryView.Registry64))
                 {
                     hklm.OpenSubKey(@"SOFTWARE\Galtarix\Transformation\4.0\Server", true)?.Close();
                 }
