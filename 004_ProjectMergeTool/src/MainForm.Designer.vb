@@ -960,9 +960,9 @@ Partial Class MainForm
         Me.Panel16.Controls.Add(Me.lbFields)
         Me.Panel16.Location = New System.Drawing.Point(1, 0)
         Me.Panel16.Name = "Panel16"
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
+        InitializeSteps()
+        InitializeToolbars()
+        InitializeLayout()
     End Sub
 
 
