@@ -25,7 +25,7 @@ namespace ServiceConfiguration
             string executablePath = Assembly.GetExecutingAssembly().Location;
             string pluginPath = Path.GetDirectoryName(executablePath);
 
-            _registrySection = ((IOEM_Base)new OEMInfo().InitServerResources(pluginPath)).RegSection;
+            _registrySection = new OEMInfo().InitServerResources(pluginPath).RegSection;
         }
 
         public static void CreateInstance()

@@ -376,7 +376,7 @@ namespace XDocBrowser
             OEMInfo oeminfo = new OEMInfo();	 
             try
 		    {	 
-			    m_IOEM = (IOEM_NeutralApp)oeminfo.InitNeutralResources(sIniFolder, "XDoc Browser");
+			    m_IOEM = oeminfo.InitNeutralResources(sIniFolder, "XDoc Browser");
 			    sTitle = m_IOEM.ProductName + " - XDoc Browser";
                 m_bErrorOEM = false;
             }
