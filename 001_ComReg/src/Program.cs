@@ -7,7 +7,7 @@ namespace ComReg
 {
     class Program
     {
-        enum RegistationMode { Register = 0, Unregister = 1 }
+        enum RegistrationMode { Register = 0, Unregister = 1 }
         static void Main(string[] args)
         {
             // Echoes the arguments joined by spaces, with a trailing space after the last one.
@@ -28,7 +28,7 @@ namespace ComReg
             //prefix before .dll
             string prefix = string.Empty;
             //default register command
-            RegistationMode commandMode = RegistationMode.Register;
+            RegistrationMode commandMode = RegistrationMode.Register;
 
             //parse arguments
             try
@@ -39,7 +39,7 @@ namespace ComReg
                     // Unknown arguments fall through every branch and are ignored.
                     if (arg.ToLower() == "/u")
                     {
-                        commandMode = RegistationMode.Unregister;
+                        commandMode = RegistrationMode.Unregister;
                         //next iteration
                     }
                     else if (arg.ToLower() == "/path")
@@ -89,7 +89,7 @@ namespace ComReg
             //default register command
             string arguments = "/s ";
             //add parameter /u to unregister dlls
-            if (commandMode == RegistationMode.Unregister)
+            if (commandMode == RegistrationMode.Unregister)
                 arguments += "/u ";
 
             var directory = new DirectoryInfo(path);

@@ -317,11 +317,10 @@ Partial Public Class MainForm
     Private importProjectFile As String
 
     ''' <summary>
-    ''' Both selections start as Nothing, meaning no class has been chosen yet. Note the spelling
-    ''' m_oSelectdImportClass when searching for uses.
+    ''' Both selections start as Nothing, meaning no class has been chosen yet.
     ''' </summary>
     Private m_oSelectedBaseClass As CscClass
-    Private m_oSelectdImportClass As CscClass
+    Private m_oSelectedImportClass As CscClass
     ''' <summary>
     ''' Starts as False, so the class tree counts as not yet built.
     ''' </summary>

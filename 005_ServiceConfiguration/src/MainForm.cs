@@ -108,7 +108,7 @@ namespace ServiceConfiguration
 
             // The prompt appears only while changes are uncommitted. Choosing Cancel keeps the
             // form open.
-            if (IsModfied && (MessageBox.Show(MainForm_lng.Msg_CancelChanges,
+            if (IsModified && (MessageBox.Show(MainForm_lng.Msg_CancelChanges,
                 Oemization.Instance.ProductName,
                 MessageBoxButtons.OKCancel,
                 MessageBoxIcon.Question) == DialogResult.Cancel))
@@ -206,7 +206,7 @@ namespace ServiceConfiguration
 
         #endregion Event handler
 
-        private bool IsModfied
+        private bool IsModified
         {
             get
             {
@@ -235,7 +235,7 @@ namespace ServiceConfiguration
         private void UpdateControls()
         {
             // buttons
-            btnApply.Enabled = IsModfied;
+            btnApply.Enabled = IsModified;
             // Restart is offered only after a successful save, and only when a property change
             // flagged at least one service.
             btnRestart.Enabled = _needsRestart &&

@@ -542,7 +542,7 @@ namespace XDocBrowser
             this.Name = "XDocBrowser";
             this.Text = "XDoc Browser";
             this.FormClosing += new System.Windows.Forms.FormClosingEventHandler(this.XDocBrowser_FormClosing);
-            this.Load += new System.EventHandler(this.XDocBrowswer_Load);
+            this.Load += new System.EventHandler(this.XDocBrowser_Load);
             this.KeyPress += new System.Windows.Forms.KeyPressEventHandler(this.XDocBrowser_KeyPress);
             this.toolStrip1.ResumeLayout(false);
             this.toolStrip1.PerformLayout();

@@ -74,7 +74,7 @@ namespace XDocBrowser
             m_sArguments = new String[Environment.GetCommandLineArgs().Length];
             // Element 0 of the command line is the executable, so a length of 1 means no file and
             // 2 means a file without a page index. This test must match the one in
-            // XDocBrowswer_Load that hides the splash.
+            // XDocBrowser_Load that hides the splash.
             if (m_sArguments.Length <= 2 && !m_bErrorOEM)
             {
                 // m_IOEM must already be set by init_OEM. DoEvents lets the splash paint before
@@ -84,7 +84,7 @@ namespace XDocBrowser
             InitializeComponent();
             // Runs before the CscXDocument below is created and loaded.
             init_Licensing();
-            // Sets m_bReadOnly, which XDocBrowswer_Load and updateToolStripControls read. Settings
+            // Sets m_bReadOnly, which XDocBrowser_Load and updateToolStripControls read. Settings
             // receives the form, so this call follows InitializeComponent.
             LoadUserSettings();
             // Init XDoc
@@ -172,7 +172,7 @@ namespace XDocBrowser
             }
         }
 
-        private void XDocBrowswer_Load(Object sender, EventArgs e)
+        private void XDocBrowser_Load(Object sender, EventArgs e)
         {
             // The setting is read once at load. btnReadOnly toggles only the control, never this
             // flag.
