@@ -110,13 +110,13 @@ namespace XDocBrowser
                 try
                 {
                     m_sArguments = Environment.GetCommandLineArgs();
-                    FileInfo fiTest = new FileInfo(m_sArguments[1]);
+                    FileInfo fiDocument = new FileInfo(m_sArguments[1]);
                     // The comparison is case-insensitive through ToLower. Any other extension
                     // leaves the window without a document.
-                    if (fiTest.Extension.ToLower() == ".xdc")
+                    if (fiDocument.Extension.ToLower() == ".xdc")
                     {
                         // Add to MRU list
-                        m_oMRUManager.openItem(fiTest.FullName);
+                        m_oMRUManager.openItem(fiDocument.FullName);
                         // Load document
                         int iPageIndex = -1;
                         if (m_sArguments.Length > 2)
@@ -127,7 +127,7 @@ namespace XDocBrowser
                         }
                         // Runs after the recent-list entry above, so a file that fails to load is
                         // still listed.
-                        OpenXDocument(fiTest.FullName, true, iPageIndex);
+                        OpenXDocument(fiDocument.FullName, true, iPageIndex);
                     }
                 }
                 catch (FileNotFoundException fEx)
@@ -317,7 +317,6 @@ namespace XDocBrowser
         {
             this.Cursor = Cursors.WaitCursor;
             int oldDocument = m_iCurrentDocument;
-            int newDocument;
             switch (nav)
             {
                 case XDocBrowserControl.Navigation.next:
@@ -339,8 +338,7 @@ namespace XDocBrowser
                 default:
                     break;
             }
-            newDocument = m_iCurrentDocument;
-            if (oldDocument != newDocument)
+            if (oldDocument != m_iCurrentDocument)
             {
                 OpenXDocument(m_sDocuments[m_iCurrentDocument], false, -1);
             }
@@ -370,9 +368,9 @@ namespace XDocBrowser
         private void init_OEM()
         { 
             String sTitle;
-            String sFolder = Assembly.GetExecutingAssembly().Location;
+            String sAssemblyFile = Assembly.GetExecutingAssembly().Location;
             // Folder of the executable, cut at the last path separator.
-            String sIniFolder = sFolder.Substring(0, sFolder.LastIndexOf(Path.DirectorySeparatorChar));
+            String sIniFolder = sAssemblyFile.Substring(0, sAssemblyFile.LastIndexOf(Path.DirectorySeparatorChar));
             OEMInfo oeminfo = new OEMInfo();	 
             try
 		    {	 
@@ -449,21 +447,21 @@ namespace XDocBrowser
                 btnZoomBestFit.Enabled = true;
                 btnZoomFitToWidth.Enabled = true;
 
-                int pC = m_oXDoc.CDoc.Pages.Count;
-                if (pC > 1)
+                int pageCount = m_oXDoc.CDoc.Pages.Count;
+                if (pageCount > 1)
                 {
                     // CurrentPage is zero-based, so pages counts the current page and those after
                     // it. With 3 pages, page 0 gives 3 (next only), page 1 gives 2 (both) and page
                     // 2 gives 1 (previous only).
-                    int pages = pC - xdbMain.CurrentPage;
-                    if (pC == pages)
+                    int pages = pageCount - xdbMain.CurrentPage;
+                    if (pageCount == pages)
                     {
                         btnNextPage.Enabled = true;
                         btnPreviousPage.Enabled = false;
                         tsNextPage.Enabled = true;
                         tsPreviousPage.Enabled = false;
                     }
-                    else if (pages > 1 && pages < pC)
+                    else if (pages > 1 && pages < pageCount)
                     {
                         btnPreviousPage.Enabled = true;
                         btnNextPage.Enabled = true;
@@ -486,21 +484,21 @@ namespace XDocBrowser
                     tsPreviousPage.Enabled = false;
                 }
                 // Shown one-based, so CurrentPage 1 of 3 pages reads "2 / 3".
-                tslblPages.Text = (xdbMain.CurrentPage + 1).ToString() + " / " + pC.ToString();
-                int docC = m_sDocuments.Length;
-                if (docC > 1)
+                tslblPages.Text = (xdbMain.CurrentPage + 1).ToString() + " / " + pageCount.ToString();
+                int documentCount = m_sDocuments.Length;
+                if (documentCount > 1)
                 {
                     // Same scheme as the page buttons. With 4 files, index 0 gives 4 (next only)
                     // and index 3 gives 1 (previous only).
-                    int docs = docC - m_iCurrentDocument;
-                    if (docs == docC)
+                    int docs = documentCount - m_iCurrentDocument;
+                    if (docs == documentCount)
                     {
                         btnPrevDoc.Enabled = false;
                         btnNextDoc.Enabled = true;
                         tsNextDocument.Enabled = true;
                         tsPreviousDocument.Enabled = false;
                     }
-                    else if (docs > 1 && docs < docC)
+                    else if (docs > 1 && docs < documentCount)
                     {
                         btnPrevDoc.Enabled = true;
                         btnNextDoc.Enabled = true;
@@ -628,8 +626,7 @@ namespace XDocBrowser
             tsddDocuments.Items.Clear();
             foreach (String sFile in m_sDocuments)
             {
-                FileInfo fiTest = new FileInfo(sFile);
-                tsddDocuments.Items.Add(fiTest.Name);
+                tsddDocuments.Items.Add(new FileInfo(sFile).Name);
             }
             // This is an exact string comparison. If the loaded path is written differently from
             // the listed one, the index is -1.
@@ -733,11 +730,11 @@ namespace XDocBrowser
             // Ignored while a load is in progress, as in the document list handler.
             if (!m_bIsLoadingDocument)
             {
-                ToolStripMenuItem sMenu = (ToolStripMenuItem)sender;
+                ToolStripMenuItem mnuItem = (ToolStripMenuItem)sender;
                 try
                 {
-                    m_oMRUManager.openItem(sMenu.Name);
-                    OpenXDocument(sMenu.Name, true, -1);
+                    m_oMRUManager.openItem(mnuItem.Name);
+                    OpenXDocument(mnuItem.Name, true, -1);
                 }
                 catch (FileNotFoundException fEx)
                 {
