@@ -100,9 +100,7 @@ namespace ComReg
 
                 // The path is wrapped in quotes so regsvr32 reads a folder or file name with
                 // spaces as one argument; /s suppresses its message boxes.
-                var info = new ProcessStartInfo(Path.Combine(Environment.SystemDirectory, "regsvr32.exe"), arguments + "\"" + file.FullName + "\"") { UseShellExecute = true, CreateNoWindow = true };
-
-                process.StartInfo = info;
+                process.StartInfo = new ProcessStartInfo(Path.Combine(Environment.SystemDirectory, "regsvr32.exe"), arguments + "\"" + file.FullName + "\"") { UseShellExecute = true, CreateNoWindow = true };
 
                 // Start only reports whether regsvr32 was launched, not whether registration
                 // succeeded; nothing waits for the exit code, so several instances may run at

@@ -355,8 +355,7 @@ namespace Galtarix.Server.ExtractionProcess
         /// </summary>
         private static void ServerDeinitialize(object parameter)
         {
-            var _this = parameter as ExtractionProcessImpl;
-            _this._server.Deinitialize();
+            ((ExtractionProcessImpl)parameter)._server.Deinitialize();
         }
 
         private void InternalInitializeSchedulerTaskFromModifiedInfo(SchedulerTask oSchedulerTask, ModifiedInfo oModifiedInfo)

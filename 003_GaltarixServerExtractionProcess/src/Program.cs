@@ -40,8 +40,7 @@ namespace Galtarix.Server.ExtractionProcess
                 {
                     try
                     {
-                        var eventWaitHandle = EventWaitHandle.OpenExisting(args[1], EventWaitHandleRights.Modify);
-                        eventWaitHandle.Set();
+                        EventWaitHandle.OpenExisting(args[1], EventWaitHandleRights.Modify).Set();
                     }
                     catch (WaitHandleCannotBeOpenedException ex)
                     {

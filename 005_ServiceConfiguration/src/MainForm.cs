@@ -132,8 +132,7 @@ namespace ServiceConfiguration
 
         private void OnServicesButtonClick(object sender, EventArgs e)
         {
-            var info = new ProcessStartInfo("services.msc");
-            Process.Start(info);
+            Process.Start(new ProcessStartInfo("services.msc"));
         }
 
         private void OnApplyButtonClick(object sender, EventArgs e)
