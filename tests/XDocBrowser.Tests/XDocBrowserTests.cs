@@ -191,7 +191,7 @@ namespace XDocBrowser.Tests
         }
 
         [Fact]
-        public void Job1_StartWithoutFile_ShowsWindowRecentListAndNoNavigation()
+        public void StartWithoutFile_ShowsWindowRecentListAndNoNavigation()
         {
             string[] docs = Sandbox.Documents(2, 1);
             string mruDir = Path.Combine(Sandbox.Config, "XDocBrowser.Tests");
@@ -210,7 +210,7 @@ namespace XDocBrowser.Tests
         }
 
         [Fact]
-        public void Job2_CommandLineWithPageIndex_ShowsThatPageAndTheFolder()
+        public void CommandLineWithPageIndex_ShowsThatPageAndTheFolder()
         {
             string[] docs = Sandbox.Documents(3, 1, 1);
 
@@ -238,7 +238,7 @@ namespace XDocBrowser.Tests
         }
 
         [Fact]
-        public void Job2_RecentMenu_OpensFirstPageAndAGoneFileGivesItsMessage()
+        public void RecentMenu_OpensFirstPageAndAGoneFileGivesItsMessage()
         {
             string[] docs = Sandbox.Documents(3, 1);
             using (Browser b = new Browser())
@@ -267,7 +267,7 @@ namespace XDocBrowser.Tests
         }
 
         [Fact]
-        public void Job3_PagesAndDocuments_MoveAndEnableOnlyWhereTheyCan()
+        public void PagesAndDocuments_MoveAndEnableOnlyWhereTheyCan()
         {
             string[] docs = Sandbox.Documents(3, 1, 1);
             using (Browser b = new Browser())
@@ -301,7 +301,7 @@ namespace XDocBrowser.Tests
         }
 
         [Fact]
-        public void Job4_Zoom_StepsHoldRepeatsAndFitButtonsMatch()
+        public void Zoom_StepsHoldRepeatsAndFitButtonsMatch()
         {
             string[] docs = Sandbox.Documents(1);
             using (Browser b = new Browser())
@@ -349,7 +349,7 @@ namespace XDocBrowser.Tests
         }
 
         [Fact]
-        public void Job5_TogglesEditSaveAndReload()
+        public void TogglesEditSaveAndReload()
         {
             string[] docs = Sandbox.Documents(1);
             using (Browser b = new Browser())
@@ -385,7 +385,7 @@ namespace XDocBrowser.Tests
         }
 
         [Fact]
-        public void Job6_ClosingChangedDocumentAsksAndSettingsAndRecentListAreSaved()
+        public void ClosingChangedDocumentAsksAndSettingsAndRecentListAreSaved()
         {
             string[] docs = Sandbox.Documents(1);
             using (Browser b = new Browser())
@@ -412,7 +412,7 @@ namespace XDocBrowser.Tests
         }
 
         [Fact]
-        public void Job7_HelpContentsAndAbout()
+        public void HelpContentsAndAbout()
         {
             using (Browser b = new Browser())
             {
